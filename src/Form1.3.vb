@@ -71,7 +71,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The six per-kind output paths are usable only while this box is checked.
     ''' </summary>
-    Private Sub Cbx_dt_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbx_dt.CheckStateChanged
+    Private Sub Cbx_dt_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cbx_dt.CheckedChanged
         If Cbx_dt.Checked = True Then
             dtout_on()
         Else
@@ -227,7 +227,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Shared by the folder buttons; the sender's Name chooses which box receives the chosen path.
     ''' </summary>
-    Private Sub Btn_dir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_indir.Click, Btn_otdir.Click
+    Private Sub Btn_dir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_indir.Click, Btn_otdir.Click, Btn_errdir.Click
         'フォルダを選択する場合
         Select Case sender.name
             Case "Btn_indir"
@@ -246,7 +246,7 @@ Partial Public Class Form1
                 Case "Btn_otdir"
                     Txb_otdir.Text = FolderBrowserDialog.SelectedPath
                 Case "Btn_errdir"
-                    lbl.Text = FolderBrowserDialog.SelectedPath
+                    Txb_errdir.Text = FolderBrowserDialog.SelectedPath
             End Select
         Else
             Return
@@ -262,7 +262,7 @@ Partial Public Class Form1
 	End Sub
 
 	''' <summary>
-	''' Always clears Cbx_db and checks Cbx_dt. Checking Cbx_dt raises its CheckStateChanged
+	''' Always clears Cbx_db and checks Cbx_dt. Checking Cbx_dt raises its CheckedChanged
 	''' handler, which enables the output fields.
 	''' </summary>
 	Private Sub Cbx_mdb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cbx_mdb.Click

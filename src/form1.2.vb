@@ -116,7 +116,7 @@ Partial Public Class Form1
                                                                                       Btn_fsch.Click, Txb_Ffile.DoubleClick, _
                                                                                       Btn_ff4sch.Click, Txb_FF4file.DoubleClick, _
                                                                                       Btn_dpcsch.Click, Txb_dpcfile.DoubleClick, _
-                                                                                      Btn_dsch.Click
+                                                                                      Btn_dsch.Click, Txb_Dfile.DoubleClick
 
         'ファイルを開くルールを示す文字列を設定する
         OpenFileDialog.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
@@ -143,7 +143,7 @@ Partial Public Class Form1
             Txb_FF1file.Text = OpenFileDialog.FileName
         ElseIf sender.name = "Btn_ff4sch" Or sender.name = "Txb_FF4file" Then
             Txb_FF4file.Text = OpenFileDialog.FileName
-        ElseIf sender.name = "Btn_dpcsch" Or sender.name = "Txb_DPCfile" Then
+        ElseIf sender.name = "Btn_dpcsch" Or sender.name = "Txb_dpcfile" Then
             Txb_dpcfile.Text = OpenFileDialog.FileName
         ElseIf sender.name = "Btn_dsch" Or sender.name = "Txb_Dfile" Then
             Txb_Dfile.Text = OpenFileDialog.FileName
@@ -159,8 +159,8 @@ Partial Public Class Form1
                                                                                        Btn_ff1osch.Click, Txb_FF1out.DoubleClick, _
                                                                                        Btn_fosch.Click, Txb_Fout.DoubleClick, _
                                                                                        Btn_ff4osch.Click, Txb_FF4out.DoubleClick, _
-                                                                                       Btn_dpcosch.Click, _
-                                                                                       Btn_dosch.Click
+                                                                                       Btn_dpcosch.Click, Txb_DPCout.DoubleClick, _
+                                                                                       Btn_dosch.Click, Txb_Dout.DoubleClick
         'ファイルを開くルールを示す文字列を設定する
         SaveFileDialog.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
 
@@ -623,4 +623,75 @@ Partial Public Class Form1
         End If
 
     End Sub
+
+    '-----------------------------------------------------------------------------------
+    ' Name	: Function
+    ' Function	: 前処理（構造定義によるデータ変換）
+    ' Argument	: ctrl = 種別(E, F, FF1, FF4, DPC, D), file = ファイル制御クラス
+    ' Return	: 作成したデータファイル名
+    ' Remark	: データ作成時は出力ファイル、それ以外は一時ファイル
+    '--------------------------------------------------------------------------------
+    Private Function file_ctrl(ByVal ctrl As String, ByVal file As filectl) As String
+        Dim tmp_name, line, cmd(), fld(), buf(), value As String
+        Dim i, cnt As Integer
+
+        If Cbx_dt.Checked = True Then
+            Select Case (ctrl)
+                Case "E"
+                    tmp_name = Txb_Eout.Text
+                Case "F"
+                    tmp_name = Txb_Fout.Text
+                Case "FF1"
+                    tmp_name = Txb_FF1out.Text
+                Case "FF4"
+                    tmp_name = Txb_FF4out.Text
+                Case "DPC"
+                    tmp_name = Txb_DPCout.Text
+                Case Else
+                    tmp_name = Txb_Dout.Text
+            End Select
+        Else
+            tmp_name = System.IO.Path.GetTempFileName()
+        End If
+
+        Dim sr As New StreamReader(file.prcfile, System.Text.Encoding.Default)
+        Dim sw As New StreamWriter(tmp_name, False, System.Text.Encoding.Default)
+        cnt = 0
+        line = sr.ReadLine
+        Do While Not line Is Nothing
+            fld = line.Split(vbTab)
+            ReDim buf(setup.stp_cnt(ctrl) - 1)
+            For i = 0 To setup.stp_cnt(ctrl) - 1
+                ' 定義の後ろの欠けた項目は空とする
+                cmd = setup.get_cmd(ctrl, i)
+                ReDim Preserve cmd(PAD)
+                value = ""
+                If Val(cmd(POS)) >= 1 And Val(cmd(POS)) <= fld.Length Then
+                    value = fld(Val(cmd(POS)) - 1)
+                End If
+                ' 値がない場合は初期値
+                If value = "" Then
+                    value = cmd(INIT)
+                End If
+                ' 桁埋め（数値項目は左、それ以外は右）
+                If cmd(PAD) <> "" Then
+                    If cmd([TYPE]) = "n" Then
+                        value = value.PadLeft(Val(cmd(LEN)), cmd(PAD).Chars(0))
+                    Else
+                        value = value.PadRight(Val(cmd(LEN)), cmd(PAD).Chars(0))
+                    End If
+                End If
+                buf(i) = value
+            Next
+            sw.Write(Txb_sinym.Text & vbTab & String.Join(vbTab, buf) & vbCrLf)
+            cnt = cnt + 1
+            line = sr.ReadLine
+        Loop
+        sr.Dispose()
+        sw.Dispose()
+
+        Rtb_msg.AppendText("　出力件数 ---------------------->" & cnt & vbCrLf)
+
+        Return tmp_name
+    End Function
 End Class
