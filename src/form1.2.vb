@@ -633,7 +633,7 @@ Partial Public Class Form1
     '--------------------------------------------------------------------------------
     Private Function file_ctrl(ByVal ctrl As String, ByVal file As filectl) As String
         Dim tmp_name, line, cmd(), fld(), buf(), value As String
-        Dim i, cnt As Integer
+        Dim i, no, cnt As Integer
 
         If Cbx_dt.Checked = True Then
             Select Case (ctrl)
@@ -666,8 +666,9 @@ Partial Public Class Form1
                 cmd = setup.get_cmd(ctrl, i)
                 ReDim Preserve cmd(PAD)
                 value = ""
-                If Val(cmd(POS)) >= 1 And Val(cmd(POS)) <= fld.Length Then
-                    value = fld(Val(cmd(POS)) - 1)
+                no = Val(cmd(POS))
+                If no >= 1 And no <= fld.Length Then
+                    value = fld(no - 1)
                 End If
                 ' 値がない場合は初期値
                 If value = "" Then
