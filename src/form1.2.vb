@@ -632,7 +632,7 @@ Partial Public Class Form1
     ' Remark	: データ作成時は出力ファイル、それ以外は一時ファイル
     '--------------------------------------------------------------------------------
     Private Function file_ctrl(ByVal ctrl As String, ByVal file As filectl) As String
-        Dim tmp_name, line, cmd(), fld(), buf(), value As String
+        Dim tmp_name, line, cmd(), defs()(), fld(), buf(), value As String
         Dim i, no, cnt As Integer
 
         If Cbx_dt.Checked = True Then
@@ -654,17 +654,22 @@ Partial Public Class Form1
             tmp_name = System.IO.Path.GetTempFileName()
         End If
 
+        ' 定義は1度だけ読み、後ろの欠けた項目は空とする
+        ReDim defs(setup.stp_cnt(ctrl) - 1)
+        For i = 0 To defs.Length - 1
+            defs(i) = setup.get_cmd(ctrl, i)
+            ReDim Preserve defs(i)(PAD)
+        Next
+
         Dim sr As New StreamReader(file.prcfile, System.Text.Encoding.Default)
         Dim sw As New StreamWriter(tmp_name, False, System.Text.Encoding.Default)
         cnt = 0
         line = sr.ReadLine
         Do While Not line Is Nothing
             fld = line.Split(vbTab)
-            ReDim buf(setup.stp_cnt(ctrl) - 1)
-            For i = 0 To setup.stp_cnt(ctrl) - 1
-                ' 定義の後ろの欠けた項目は空とする
-                cmd = setup.get_cmd(ctrl, i)
-                ReDim Preserve cmd(PAD)
+            ReDim buf(defs.Length - 1)
+            For i = 0 To defs.Length - 1
+                cmd = defs(i)
                 value = ""
                 no = Val(cmd(POS))
                 If no >= 1 And no <= fld.Length Then
