@@ -47,6 +47,8 @@ Partial Public Class Form1
         ' Process.Start throws when bcp.exe cannot be found, and nothing in this method catches
         ' it.
         p.Start()
+        ' stderr は別に読み切り、bcp が書き込みで止まらないようにする
+        Dim errout As Task(Of String) = p.StandardError.ReadToEndAsync()
 
         ' stdout から、1行読み込み
         msg = p.StandardOutput.ReadLine()
@@ -60,11 +62,13 @@ Partial Public Class Form1
             Rtb_msg.ScrollToCaret()
         Loop
         Rtb_msg.ScrollToCaret()
-        msg = p.StandardOutput.ReadToEnd()
+        msg = p.StandardOutput.ReadToEnd() & errout.Result
         If msg <> "" Then
             Rtb_msg.AppendText(msg)
         End If
         Rtb_msg.ScrollToCaret()
+        p.WaitForExit()
+        p.Dispose()
 
     End Sub
 
@@ -231,11 +235,11 @@ Partial Public Class Form1
         'フォルダを選択する場合
         Select Case sender.name
             Case "Btn_indir"
-                OpenFileDialog.InitialDirectory = indir
+                FolderBrowserDialog.SelectedPath = indir
             Case "Btn_otdir"
-                OpenFileDialog.InitialDirectory = otdir
+                FolderBrowserDialog.SelectedPath = otdir
             Case "Btn_errdir"
-                OpenFileDialog.InitialDirectory = errdir
+                FolderBrowserDialog.SelectedPath = errdir
         End Select
 
         If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then

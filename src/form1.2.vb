@@ -501,39 +501,39 @@ Partial Public Class Form1
             Return msgs
         End If
 
-        ' 出力ファイルチェック
+        ' 出力ファイルチェック（出力先のフォルダが有ること）
         If Txb_Eout.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_Efile.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_Eout.Text))) = False Then
                 msgs = msgs + "Ｅファイル：出力ファイルが無効" + vbCrLf
             End If
         End If
 
         If Txb_Fout.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_Ffile.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_Fout.Text))) = False Then
                 msgs = msgs + "Ｆファイル：出力ファイルが無効" + vbCrLf
             End If
         End If
 
         If Txb_FF1out.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_FF1file.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_FF1out.Text))) = False Then
                 msgs = msgs + "様式１ファイル：出力ファイルが無効" + vbCrLf
             End If
         End If
 
         If Txb_FF4out.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_FF4file.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_FF4out.Text))) = False Then
                 msgs = msgs + "様式４ファイル：出力ファイルが無効" + vbCrLf
             End If
         End If
 
         If Txb_DPCout.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_dpcfile.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_DPCout.Text))) = False Then
                 msgs = msgs + "ＤＰＣファイル：出力ファイルが無効" + vbCrLf
             End If
         End If
 
         If Txb_Dout.Text <> "" And Cbx_dt.checked = True Then
-            If System.IO.File.Exists(Txb_Dfile.Text) = False Then
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(Txb_Dout.Text))) = False Then
                 msgs = msgs + "Ｄファイル：出力ファイルが無効" + vbCrLf
             End If
         End If

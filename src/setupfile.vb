@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Text
 ''' <summary>
 ''' Keeps one definition table per data kind; each row is a tab-split line. VB bounds are inclusive,
-''' so capacities are 31, 31, 201, 31, 11 and 41 rows.
+''' so capacities start at 31, 31, 201, 31, 11 and 41 rows, and grow when a file has more.
 ''' </summary>
 Public Class setupfile
     Dim Efile(30)(), Ffile(30)(), FF1file(200)(), FF4file(30)(), DPCfile(10)(), Dfile(40)() As String
@@ -97,53 +97,76 @@ Public Class setupfile
         End If
         ' Encoding.Default is the system ANSI code page.
         Dim sr As New StreamReader(filename, Encoding.Default)
-        buf(0) = ""
-        buf(1) = ""
-        buf(2) = ""
-        buf(3) = ""
-        buf(4) = ""
-        st = buf
-        ' Rows are overwritten from index 0. Entries past the new count are left as they were.
-        i = 0
-        line = sr.ReadLine
-        Do While line <> ""
-            st = line.Split(vbTab)
-            msg = line.Substring(0, 1)
-            If msg = "-" Then
-            Else
-                ' Every kept line needs at least two fields, and type "n" needs at least four, or
-                ' the index throws.
-                If st(1) = "n" Then
-                    ' 数値項目(n)に値がない場合に0を設定
-                    If st(3) = "" Then
-                        st(3) = "0"
-                    End If
-                End If
-                Select Case (item)
-                    Case "E"
-                        Efile(i) = st
-                        Ecnt = i + 1
-                    Case "F"
-                        Ffile(i) = st
-                        Fcnt = i + 1
-                    Case "FF1"
-                        FF1file(i) = st
-                        FF1cnt = i + 1
-                    Case "FF4"
-                        FF4file(i) = st
-                        FF4cnt = i + 1
-                    Case "DPC"
-                        DPCfile(i) = st
-                        DPCcnt = i + 1
-                    Case "D"
-                        Dfile(i) = st
-                        DCcnt = i + 1
-                End Select
-                i = i + 1
-            End If
+        Try
+            buf(0) = ""
+            buf(1) = ""
+            buf(2) = ""
+            buf(3) = ""
+            buf(4) = ""
+            st = buf
+            ' Rows are overwritten from index 0. Entries past the new count are left as they were.
+            i = 0
+            Select Case (item)
+                Case "E"
+                    Ecnt = 0
+                Case "F"
+                    Fcnt = 0
+                Case "FF1"
+                    FF1cnt = 0
+                Case "FF4"
+                    FF4cnt = 0
+                Case "DPC"
+                    DPCcnt = 0
+                Case "D"
+                    DCcnt = 0
+            End Select
             line = sr.ReadLine
-        Loop
-        sr.Dispose()
+            Do While line <> ""
+                st = line.Split(vbTab)
+                msg = line.Substring(0, 1)
+                If msg = "-" Then
+                Else
+                    ' Every kept line needs at least two fields, and type "n" needs at least four, or
+                    ' the index throws.
+                    If st(1) = "n" Then
+                        ' 数値項目(n)に値がない場合に0を設定
+                        If st(3) = "" Then
+                            st(3) = "0"
+                        End If
+                    End If
+                    Select Case (item)
+                        Case "E"
+                            If i > UBound(Efile) Then ReDim Preserve Efile(i)
+                            Efile(i) = st
+                            Ecnt = i + 1
+                        Case "F"
+                            If i > UBound(Ffile) Then ReDim Preserve Ffile(i)
+                            Ffile(i) = st
+                            Fcnt = i + 1
+                        Case "FF1"
+                            If i > UBound(FF1file) Then ReDim Preserve FF1file(i)
+                            FF1file(i) = st
+                            FF1cnt = i + 1
+                        Case "FF4"
+                            If i > UBound(FF4file) Then ReDim Preserve FF4file(i)
+                            FF4file(i) = st
+                            FF4cnt = i + 1
+                        Case "DPC"
+                            If i > UBound(DPCfile) Then ReDim Preserve DPCfile(i)
+                            DPCfile(i) = st
+                            DPCcnt = i + 1
+                        Case "D"
+                            If i > UBound(Dfile) Then ReDim Preserve Dfile(i)
+                            Dfile(i) = st
+                            DCcnt = i + 1
+                    End Select
+                    i = i + 1
+                End If
+                line = sr.ReadLine
+            Loop
+        Finally
+            sr.Dispose()
+        End Try
     End Sub
 
     ''' <summary>

@@ -145,7 +145,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Checks_before_a_run_report_an_empty_month_and_a_missing_input()
+    Public Sub Checks_before_a_run_report_an_empty_month_a_missing_input_and_a_missing_output_folder()
         Open("1	x")
         form.Cbx_dt.Checked = True
         form.Txb_Efile.Text = Here("none.txt")
@@ -156,6 +156,16 @@ Public Class Form1Tests
         Assert.Contains("Ｅファイル：入力ファイルが無効", shown.Single())
         Assert.False(File.Exists(Here("e.out")))
         Assert.Equal("", form.Rtb_msg.Text)
+
+        ' An output name beside an empty input is not checked against that input.
+        shown.Clear()
+        File.WriteAllText(Here("e.txt"), "a")
+        form.Txb_sinym.Text = "201204"
+        form.Txb_Efile.Text = Here("e.txt")
+        form.Txb_Eout.Text = Here("none/e.out")
+        form.Txb_Fout.Text = Here("f.out")
+        form.Btn_run.PerformClick()
+        Assert.Equal("Ｅファイル：出力ファイルが無効" & vbCrLf, shown.Single())
     End Sub
 
     <Fact>
@@ -184,12 +194,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Run_in_debug_mode_shows_the_bcp_command_and_logs_rejected_rows()
+    Public Sub Run_in_debug_mode_shows_the_bcp_command_and_its_errors_and_logs_rejected_rows()
         Open("2	x" & vbCrLf & "1	x", debug:="1", format:=Layout("|"))
-        Run("p	q" & vbCrLf & "r	s" & vbCrLf)
+        ' More error lines than a pipe holds.
+        Dim rows = Enumerable.Range(1, 3000)
+        Run(String.Concat(rows.Select(Function(n) "p" & n & vbTab & "q" & vbCrLf)))
 
         Assert.Contains("test(bcp command) --> [bcp.exe dbo.E in """, form.Rtb_msg.Text)
         Assert.Contains("0 rows copied.", form.Rtb_msg.Text)
-        Assert.Equal("201204	q	p" & vbCrLf & "201204	s	r" & vbCrLf, File.ReadAllText(Here("err/E.log")))
+        Assert.Contains("Error: row 3000, column 1: terminator not found", form.Rtb_msg.Text)
+        Assert.Equal(String.Concat(rows.Select(Function(n) "201204	q	p" & n & vbCrLf)), File.ReadAllText(Here("err/E.log")))
     End Sub
 End Class

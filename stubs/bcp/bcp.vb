@@ -2,7 +2,8 @@
 ' It does what impdb asks of bcp: <table> in <data file> -f <format file> -T [-e <error file>].
 ' The format file is bcp's non-XML one. A table stands in a folder: each row copied is appended
 ' to <table>.txt in the folder named by BCP_DB (the current folder when it is unset), its values
-' tab-separated in server column order. A record that does not fit is reported and not copied.
+' tab-separated in server column order. A record that does not fit is reported on standard error
+' and not copied.
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -73,7 +74,7 @@ Module bcp
                 pos = at + term(i).Length
             Next
             If i < count - 1 Then
-                Console.WriteLine("Error: row " & (r + 1) & ", column " & (i + 1) & ": terminator not found")
+                Console.Error.WriteLine("Error: row " & (r + 1) & ", column " & (i + 1) & ": terminator not found")
                 If Not errs Is Nothing Then
                     errs.Write(rec & term(count - 1))
                 End If
