@@ -159,12 +159,9 @@ Public Class Form1Tests
 
         ' An output name beside an empty input is not checked against that input.
         shown.Clear()
-        File.WriteAllText(Here("e.txt"), "a")
-        form.Txb_sinym.Text = "201204"
-        form.Txb_Efile.Text = Here("e.txt")
         form.Txb_Eout.Text = Here("none/e.out")
         form.Txb_Fout.Text = Here("f.out")
-        form.Btn_run.PerformClick()
+        Run("a")
         Assert.Equal("Ｅファイル：出力ファイルが無効" & vbCrLf, shown.Single())
     End Sub
 
