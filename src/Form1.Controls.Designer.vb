@@ -1,6 +1,71 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Txb_sinym As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Rtb_msg As System.Windows.Forms.RichTextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_ff1tbl As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff1tbl As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ff1fmtsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff1fmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ff1defsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff1stup As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_ftbl As System.Windows.Forms.Button
+    Friend WithEvents Txb_ftbl As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ffmtsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_ffmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Btn_fdefsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_fstup As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_etbl As System.Windows.Forms.Button
+    Friend WithEvents Txb_etbl As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Btn_efmtsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_efmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Btn_edefsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_estup As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_ff4tbl As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff4tbl As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ff4fmtsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff4fmt As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ff4defsch As System.Windows.Forms.Button
+    Friend WithEvents Txb_ff4stup As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Btn_eosch As System.Windows.Forms.Button
+    Friend WithEvents Txb_Eout As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Btn_esch As System.Windows.Forms.Button
+    Friend WithEvents Txb_Efile As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Btn_ff1osch As System.Windows.Forms.Button
+    Friend WithEvents Txb_FF1out As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ff1sch As System.Windows.Forms.Button
+    Friend WithEvents Txb_FF1file As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Btn_fosch As System.Windows.Forms.Button
+    Friend WithEvents Txb_Fout As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Btn_fsch As System.Windows.Forms.Button
     Friend WithEvents Txb_Ffile As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
