@@ -210,7 +210,7 @@ Partial Public Class Form1
 
         ' Any check message stops the run before any file is processed, so one bad entry blocks
         ' every kind.
-        If exec_check() <> "" Then
+        If chkmsgs <> "" Then
             MessageBox.Show(chkmsgs)
             Exit Sub
         End If
