@@ -6,7 +6,7 @@ Imports System.Text
 ''' </summary>
 Public Class setupfile
     Dim Efile(30)(), Ffile(30)(), FF1file(200)(), FF4file(30)(), DPCfile(10)(), Dfile(40)() As String
-    Dim Ecnt, Fcnt, FF1cnt, FF4cnt, DPCcnt, DCcnt As Integer
+    Dim Ecnt, Fcnt, FF1cnt, FF4cnt, DPCcnt, Dcnt As Integer
 
     ''' <summary>
     ''' The setters discard their value; counts change only through init.
@@ -50,7 +50,7 @@ Public Class setupfile
     End Property
     Public Property D_cnt() As Integer
         Get
-            D_cnt = DCcnt
+            D_cnt = Dcnt
         End Get
         Set(ByVal Value As Integer)
         End Set
@@ -69,7 +69,7 @@ Public Class setupfile
                 Case "DPC"
                     Return DPCcnt
                 Case "D"
-                    Return DCcnt
+                    Return Dcnt
             End Select
             ' An unknown kind gives 0.
             Return 0
@@ -89,7 +89,7 @@ Public Class setupfile
     ''' </summary>
     Private Sub tblmake(ByVal item As String, ByVal filename As String)
         Dim line As String
-        Dim st(), buf(4), msg As String
+        Dim st(), head As String
         Dim i As Integer
         If Not (File.Exists(filename)) Then
             MessageBox.Show("ｉｎｉファイル無し" & vbCrLf & filename & "確認してください")
@@ -98,12 +98,6 @@ Public Class setupfile
         ' Encoding.Default is the system ANSI code page.
         Dim sr As New StreamReader(filename, Encoding.Default)
         Try
-            buf(0) = ""
-            buf(1) = ""
-            buf(2) = ""
-            buf(3) = ""
-            buf(4) = ""
-            st = buf
             ' Rows are overwritten from index 0. Entries past the new count are left as they were.
             i = 0
             Select Case (item)
@@ -118,13 +112,13 @@ Public Class setupfile
                 Case "DPC"
                     DPCcnt = 0
                 Case "D"
-                    DCcnt = 0
+                    Dcnt = 0
             End Select
             line = sr.ReadLine
             Do While line <> ""
                 st = line.Split(vbTab)
-                msg = line.Substring(0, 1)
-                If msg = "-" Then
+                head = line.Substring(0, 1)
+                If head = "-" Then
                 Else
                     ' Every kept line needs at least two fields, and type "n" needs at least four, or
                     ' the index throws.
@@ -158,7 +152,7 @@ Public Class setupfile
                         Case "D"
                             If i > UBound(Dfile) Then ReDim Preserve Dfile(i)
                             Dfile(i) = st
-                            DCcnt = i + 1
+                            Dcnt = i + 1
                     End Select
                     i = i + 1
                 End If
