@@ -10,11 +10,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Builds a bcp "in" command for one table and runs it, writing its output to Rtb_msg. The
-    ''' target table and format file come from file; tbl only names the error log. -T logs in with
+    ''' target table and format file come from file; ctrl only names the error log. -T logs in with
     ''' Windows integrated authentication. Example: tblname "dbo.E", tmp_name "C:\in\e.txt" and
     ''' fmtfile "C:\fmt\e.fmt" give: dbo.E in "C:\in\e.txt" -f "C:\fmt\e.fmt"  -T
     ''' </summary>
-    Private Sub impdb(ByVal tbl As String, ByVal tmp_name As String, ByVal file As filectl)
+    Private Sub impdb(ByVal ctrl As String, ByVal tmp_name As String, ByVal file As filectl)
         Dim msg As String
         Dim cmd, args As String
         cmd = "bcp.exe"
@@ -25,9 +25,9 @@ Partial Public Class Form1
         args = Replace(args, "@tmpfile", tmp_name)
         args = Replace(args, "@format", file.fmtfile)
         If mode = True Then
-            ' -e makes bcp write rows it rejects to <errdir>\<tbl>.log. This is only added in
+            ' -e makes bcp write rows it rejects to <errdir>\<ctrl>.log. This is only added in
             ' debug mode.
-            args = args & " -e """ & Txb_errdir.Text & "\" & tbl & ".log"""
+            args = args & " -e """ & Txb_errdir.Text & "\" & ctrl & ".log"""
             Rtb_msg.AppendText(vbCrLf)
             Rtb_msg.AppendText("test(bcp command) --> [" & cmd & " " & args & "]" & vbCrLf)
             Rtb_msg.AppendText(vbCrLf)
@@ -329,15 +329,15 @@ Public Class ini_Ctrl
     ''' An empty or missing value returns def as text, "True" or "False".
     ''' </summary>
     Public Function Get_item(ByVal group As String, ByVal tag As String, ByVal def As Boolean) As String
-        Dim file As String
+        Dim value As String
         Dim s As New System.Text.StringBuilder
         s.Capacity = 256
         GetPrivateProfileString(group, tag, "", s, s.Capacity, ini_file)
-        file = s.ToString
-        If (file = "") Then
+        value = s.ToString
+        If (value = "") Then
             Return (def)
         Else
-            Return (file)
+            Return (value)
         End If
     End Function
 End Class
