@@ -443,7 +443,6 @@ Partial Public Class Form1
         ' Returns an empty string when every check passes. Otherwise it returns one message line
         ' per failed check, so the caller can show them all at once.
         Dim msgs As String = ""
-        Dim chk As String = ""
 
         ' 入力必須チェック
         If Txb_sinym.Text = "" Then
